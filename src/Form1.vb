@@ -1,0 +1,8 @@
+Public Class Form1
+
+    ' Form1 is the main window: SplashScreen1, the startup form, only hides itself, so closing
+    ' Form1 ends the program and lets My.Application raise Shutdown.
+    Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Application.Exit()
+    End Sub
+End Class
