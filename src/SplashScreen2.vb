@@ -1,3 +1,4 @@
 Public Class SplashScreen2
+    Inherits System.Windows.Forms.Form
 
 End Class
