@@ -1,7 +1,12 @@
 ' All tests sit in one class: xunit runs them in sequence, as forms in one process need.
 Public Class JobTests
 
-    Private Shared ReadOnly Forms As Global.PCSLAVE.My.MyProject.MyForms = Global.PCSLAVE.My.MyProject.Forms
+    ' The program's default form instances are kept per thread: read them on the test's own thread.
+    Private Shared ReadOnly Property Forms As Global.PCSLAVE.My.MyProject.MyForms
+        Get
+            Return Global.PCSLAVE.My.MyProject.Forms
+        End Get
+    End Property
 
     <Fact>
     Public Sub StartRunsPastTheHandOffWithoutErrors()
