@@ -8,12 +8,12 @@ Public NotInheritable Class SplashScreen1
         Timer1.Start()
     End Sub
     Public Sub wait(ByVal Dt As Double)
-        Dim Tstart As Double = Now.DayOfYear
+        Dim Tstart As Double = Now.Date.ToOADate()
         Dim Ts As Double = Now.TimeOfDay.TotalSeconds
         Try
             While True
                 Application.DoEvents()
-                Dim T As Double = Now.DayOfYear
+                Dim T As Double = Now.Date.ToOADate()
                 Dim Tm As Double = Now.TimeOfDay.TotalSeconds
                 Dim dD As Double = T - Tstart
                 ' Adds 86400 seconds per elapsed day, so a wait that crosses midnight still ends.

@@ -62,6 +62,22 @@ Public Class JobTests
             clock.Restart()
             splash.wait(0)
             Assert.True(clock.Elapsed.TotalSeconds < 1.0)
+
+            ' A wait that starts a second before New Year's midnight: the local clock is set there
+            ' through Mono's cached local time zone, and restored after.
+            TimeZoneInfo.ClearCachedData()
+            Dim zone As TimeZoneInfo = TimeZoneInfo.CreateCustomTimeZone("NewYear", TimeSpan.Zero, "NewYear", "NewYear")
+            GetType(TimeZoneInfo).GetField("_baseUtcOffset", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(
+                zone, New Date(Date.UtcNow.Year, 12, 31, 23, 59, 59) - Date.UtcNow)
+            Dim cached As Object = GetType(TimeZoneInfo).GetField("s_cachedData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+            cached.GetType().GetField("_localTimeZone", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(cached, zone)
+            Try
+                Dim waiting As New Threading.Thread(Sub() splash.wait(2)) With {.IsBackground = True}
+                waiting.Start()
+                Assert.True(waiting.Join(5000), "wait(2) from 23:59:59 on 31 December did not end")
+            Finally
+                TimeZoneInfo.ClearCachedData()
+            End Try
         End Using
     End Sub
 
