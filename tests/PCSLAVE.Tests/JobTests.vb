@@ -14,8 +14,10 @@ Public Class JobTests
         Dim start As New ProcessStartInfo("mono", """" & exe & """") With {
             .UseShellExecute = False, .RedirectStandardError = True}
         Dim errors As New System.Text.StringBuilder()
+        ' Mono's X11 driver now and then prints this warning of its own at start; it is no error of PCSLAVE.
+        Const monoLocaleWarning As String = "Could not set X locale modifiers"
         Using program As Process = Process.Start(start)
-            AddHandler program.ErrorDataReceived, Sub(s, e) If e.Data IsNot Nothing Then errors.AppendLine(e.Data)
+            AddHandler program.ErrorDataReceived, Sub(s, e) If e.Data IsNot Nothing AndAlso e.Data <> monoLocaleWarning Then errors.AppendLine(e.Data)
             program.BeginErrorReadLine()
             Dim exited As Boolean = program.WaitForExit(8000)
             If Not exited Then program.Kill()
